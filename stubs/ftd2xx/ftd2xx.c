@@ -13,9 +13,11 @@ enum { ADAPTER = 1 };
 
 static int is_open;
 
+static int opened(int64_t handle) { return handle == ADAPTER && is_open; }
+
 static int64_t order(int64_t handle, const char *line)
 {
-    if (handle != ADAPTER || !is_open) return FT_INVALID_HANDLE;
+    if (!opened(handle)) return FT_INVALID_HANDLE;
     fprintf(stderr, "%s\n", line);
     return FT_OK;
 }
@@ -45,7 +47,7 @@ int64_t FT_ClrRts(int64_t handle) { return order(handle, "RTS off"); }
 
 int FT_GetModemStatus(int handle, int *status)
 {
-    if (handle != ADAPTER || !is_open) return FT_INVALID_HANDLE;
+    if (!opened(handle)) return FT_INVALID_HANDLE;
     const char *name = getenv("FTD2XX_MODEM_STATUS");
     FILE *file = name ? fopen(name, "r") : NULL;
     *status = 0;
