@@ -123,6 +123,7 @@ Public Class DXE
 
             End With
         Catch ex As Exception
+            SerialPort1.Close()
             MsgBox("Fehleingabe!")
         End Try
     End Sub

@@ -18,12 +18,12 @@ Public Class Form1
     ByVal lngFlags As Integer, _
     ByRef lngHandle As Integer) _
       As Integer
-    Public Declare Function FT_Close Lib "FTD2XX.DLL" Alias "FT_Close" (ByVal lngHandle As Long) As Long
-    Public Declare Function FT_SetBreakOn Lib "FTD2XX.DLL" Alias "FT_SetBreakOn" (ByVal lngHandle As Long) As Long
-    Public Declare Function FT_SetDtr Lib "FTD2XX.DLL" Alias "FT_SetDtr" (ByVal lngHandle As Long) As Long
-    Public Declare Function FT_ClrDtr Lib "FTD2XX.DLL" Alias "FT_ClrDtr" (ByVal lngHandle As Long) As Long
-    Public Declare Function FT_SetRts Lib "FTD2XX.DLL" Alias "FT_SetRts" (ByVal lngHandle As Long) As Long
-    Public Declare Function FT_ClrRts Lib "FTD2XX.DLL" Alias "FT_ClrRts" (ByVal lngHandle As Long) As Long
+    Public Declare Function FT_Close Lib "FTD2XX.DLL" Alias "FT_Close" (ByVal lngHandle As Integer) As Integer
+    Public Declare Function FT_SetBreakOn Lib "FTD2XX.DLL" Alias "FT_SetBreakOn" (ByVal lngHandle As Integer) As Integer
+    Public Declare Function FT_SetDtr Lib "FTD2XX.DLL" Alias "FT_SetDtr" (ByVal lngHandle As Integer) As Integer
+    Public Declare Function FT_ClrDtr Lib "FTD2XX.DLL" Alias "FT_ClrDtr" (ByVal lngHandle As Integer) As Integer
+    Public Declare Function FT_SetRts Lib "FTD2XX.DLL" Alias "FT_SetRts" (ByVal lngHandle As Integer) As Integer
+    Public Declare Function FT_ClrRts Lib "FTD2XX.DLL" Alias "FT_ClrRts" (ByVal lngHandle As Integer) As Integer
     Public Declare Function FT_GetModemStatus Lib "FTD2XX.DLL" Alias "FT_GetModemStatus" (ByVal lngHandle As Integer, ByRef lngModemStatus As Integer) As Integer
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -47,6 +47,10 @@ Public Class Form1
         ' Cuts at the null: the 28-character name is kept and the null at position 29 is dropped.
         FT_Description = Strings.Left(FT_Description, InStr(1, FT_Description, Chr(0)) - 1)
         FT_OK = FT_OpenByDescription(FT_Description, FT_OPEN_BY_DESCRIPTION, lngHandle)
+        If FT_OK <> 0 Then
+            MsgBox("USB nicht OK...", , "IXDAREN Contest")
+            Exit Sub
+        End If
         STA.Backcolor = Color.Green
         FT_Ok = FT_SetRts(lngHandle) ' set RTS line
         FT_Ok = FT_SetDtr(lngHandle) ' set DTR line
@@ -58,6 +62,8 @@ Public Class Form1
 
     Private Sub AUS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AUS.Click
         STA.BackColor = Color.Black
+        ' Only a running pace holds the adapter open; with none, it is closed already.
+        If Not Timer1.Enabled Then Exit Sub
         ' Stop the timer before closing, so no tick runs on a closed handle.
         Timer1.Enabled = False
         FT_OK = FT_ClrRts(lngHandle)

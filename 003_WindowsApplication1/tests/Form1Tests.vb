@@ -38,12 +38,17 @@ Public Class Form1Tests
         Dim box = Start(Adapter)
         Assert.Equal("USB korrekt!", box.Text)
         Assert.Equal("IXDAREN Contest", box.Title)
-        Assert.Equal(1L, Form1.FT_Close(form.lngHandle))
+        Assert.Equal(1, Form1.FT_Close(form.lngHandle))
     End Sub
 
     <Fact>
-    Public Sub StartWithoutTheAdapterSaysSo()
+    Public Sub WithoutTheAdapterStartAndTaktEinSaySo()
         Assert.Equal("USB nicht OK...", Start(Nothing).Text)
+        Dim box As New MessageBoxAnswer()
+        form.EIN.PerformClick()
+        Assert.Equal("USB nicht OK...", box.Text)
+        Assert.Equal(Color.Black, form.STA.BackColor)
+        Assert.False(form.Timer1.Enabled)
     End Sub
 
     <Fact>
@@ -66,7 +71,9 @@ Public Class Form1Tests
         IO.File.WriteAllText(modemStatus, "32")
         RunUntil(Function() Not form.Timer1.Enabled)
         Assert.Equal(Color.Black, form.STA.BackColor)
-        Assert.Equal(1L, Form1.FT_Close(form.lngHandle))
+        form.AUS.PerformClick()
+        Assert.Equal(0L, form.FT_OK)
+        Assert.Equal(1, Form1.FT_Close(form.lngHandle))
     End Sub
 
     <Fact>
@@ -76,6 +83,6 @@ Public Class Form1Tests
         form.AUS.PerformClick()
         Assert.False(form.Timer1.Enabled)
         Assert.Equal(Color.Black, form.STA.BackColor)
-        Assert.Equal(1L, Form1.FT_Close(form.lngHandle))
+        Assert.Equal(1, Form1.FT_Close(form.lngHandle))
     End Sub
 End Class

@@ -3,7 +3,6 @@
    whose description is the one that FTD2XX_DEVICE holds (none is attached when it is unset).
    Each open and close and each order to DTR, RTS and break is printed as one line on standard
    error; FT_GetModemStatus answers the number in the file that FTD2XX_MODEM_STATUS names. */
-#include <stdint.h>
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
@@ -13,9 +12,9 @@ enum { ADAPTER = 1 };
 
 static int is_open;
 
-static int opened(int64_t handle) { return handle == ADAPTER && is_open; }
+static int opened(int handle) { return handle == ADAPTER && is_open; }
 
-static int64_t order(int64_t handle, const char *line)
+static int order(int handle, const char *line)
 {
     if (!opened(handle)) return FT_INVALID_HANDLE;
     fprintf(stderr, "%s\n", line);
@@ -32,18 +31,18 @@ int FT_OpenEx(const char *description, int flags, int *handle)
     return FT_OK;
 }
 
-int64_t FT_Close(int64_t handle)
+int FT_Close(int handle)
 {
-    int64_t status = order(handle, "close");
+    int status = order(handle, "close");
     is_open = 0;
     return status;
 }
 
-int64_t FT_SetBreakOn(int64_t handle) { return order(handle, "break on"); }
-int64_t FT_SetDtr(int64_t handle) { return order(handle, "DTR on"); }
-int64_t FT_ClrDtr(int64_t handle) { return order(handle, "DTR off"); }
-int64_t FT_SetRts(int64_t handle) { return order(handle, "RTS on"); }
-int64_t FT_ClrRts(int64_t handle) { return order(handle, "RTS off"); }
+int FT_SetBreakOn(int handle) { return order(handle, "break on"); }
+int FT_SetDtr(int handle) { return order(handle, "DTR on"); }
+int FT_ClrDtr(int handle) { return order(handle, "DTR off"); }
+int FT_SetRts(int handle) { return order(handle, "RTS on"); }
+int FT_ClrRts(int handle) { return order(handle, "RTS off"); }
 
 int FT_GetModemStatus(int handle, int *status)
 {
