@@ -51,9 +51,9 @@ Public Class Form1
             MsgBox("USB nicht OK...", , "IXDAREN Contest")
             Exit Sub
         End If
-        STA.Backcolor = Color.Green
-        FT_Ok = FT_SetRts(lngHandle) ' set RTS line
-        FT_Ok = FT_SetDtr(lngHandle) ' set DTR line
+        STA.BackColor = Color.Green
+        FT_OK = FT_SetRts(lngHandle) ' set RTS line
+        FT_OK = FT_SetDtr(lngHandle) ' set DTR line
         Timer1.Enabled = True
         ' The interval is set after enabling, so the pace is 500 ms per toggle (a 1 s DTR cycle),
         ' not the designer's 3000.
