@@ -45,7 +45,7 @@ Public Class Form1
         FT_Description = Space(29)
         FT_Description = "EVAL232 Board USB <-> Serial" & vbNullChar
         ' Cuts at the null: the 28-character name is kept and the null at position 29 is dropped.
-        FT_Description = Strings.Left(FT_Description, InStr(1, FT_Description, Chr(0)) - 1)
+        FT_Description = Strings.Left(FT_Description, InStr(1, FT_Description, vbNullChar) - 1)
         FT_OK = FT_OpenByDescription(FT_Description, FT_OPEN_BY_DESCRIPTION, lngHandle)
         If FT_OK <> 0 Then
             MsgBox("USB nicht OK...", , "IXDAREN Contest")
