@@ -43,7 +43,7 @@ Public Class DXE
             F_SP = I_SPLIT.Text
             F_TX = F_RX + F_SP
             ' Both frequencies must lie between 100 and 30000 kHz and the split within ±9.9 kHz.
-            ' 30000 kHz is 30000000 Hz, the most the eight-digit field holds.
+            ' 30000 kHz is 30000000 Hz, which fits the eight-digit field.
             If F_SP > 9.9 Or F_SP < -9.9 Or F_TX > 30000 Or F_TX < 100 Or F_RX > 30000 Or F_RX < 100 Then
                 MsgBox("Fehleingabe!")
                 Exit Sub
